@@ -10,7 +10,7 @@ namespace AxPDFtoolkitX {
     /// </summary>
     [System.Windows.Forms.AxHost.ClsidAttribute("{ede601a4-ffd6-4b99-bdb6-cb6c60b03bfd}")]
     [DesignTimeVisible(true)]
-    public class AxgtPDFDocumentX : System.Windows.Forms.AxHost {
+    public class AxgtPDFDocumentX : ActiveXHost {
         
         /// <summary>
         /// Set only by AttachInterfaces; null until the ActiveX control has been created, or if the
@@ -26,7 +26,7 @@ namespace AxPDFtoolkitX {
         /// Connection to the component's event interface, made in CreateSink and released in
         /// DetachSink.
         /// </summary>
-        private System.Windows.Forms.AxHost.ConnectionPointCookie cookie;
+        private ConnectionPointCookie cookie;
         /// <summary>
         /// Handler lists for the public events. They change only through the synchronized add and
         /// remove accessors and are read by the Raise methods.
@@ -52,7 +52,7 @@ namespace AxPDFtoolkitX {
                 base("ede601a4-ffd6-4b99-bdb6-cb6c60b03bfd") {
             // Routes the designer's About box request to the component's AboutBox method. That
             // method throws if the component is not created yet.
-            SetAboutBoxDelegate(new System.Windows.Forms.AxHost.AboutBoxDelegate(this.AboutBox));
+            SetAboutBoxDelegate(new AboutBoxDelegate(this.AboutBox));
         }
         /// <summary>
         /// The DispId values identify members in the component's dispatch interface and must match
@@ -1415,9 +1415,9 @@ namespace AxPDFtoolkitX {
             ocx.AddThumbnailListByHandle(list, imageType);
         }
         /// <summary>
-        /// stream and streamSize are ints, so the stream reference must fit in 32 bits.
+        /// stream is the address of the image bytes, a long so that a 64-bit address arrives whole.
         /// </summary>
-        public virtual void AddThumbnailByStream(int page, int stream, int streamSize, PDFtoolkitX.TxgtImageType imageType) {
+        public virtual void AddThumbnailByStream(int page, long stream, int streamSize, PDFtoolkitX.TxgtImageType imageType) {
             if ((ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddThumbnailByStream", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -1737,7 +1737,7 @@ namespace AxPDFtoolkitX {
         protected override void CreateSink() {
             try {
                 this.eventMulticaster = new AxgtPDFDocumentXEventMulticaster(this);
-                this.cookie = new System.Windows.Forms.AxHost.ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(PDFtoolkitX.IgtPDFDocumentXEvents));
+                this.cookie = new ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(PDFtoolkitX.IgtPDFDocumentXEvents));
             }
             catch (System.Exception ) {
             }

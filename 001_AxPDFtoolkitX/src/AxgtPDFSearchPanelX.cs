@@ -13,8 +13,8 @@ namespace AxPDFtoolkitX
 	/// <summary>
 	///    Represents the AxgtPDFSearchPanelX OLE control.
 	/// </summary>
-	[ClsidAttribute("{0d6b0d7e-8ee4-48e9-b6e0-c421faa7be24}"), DesignTimeVisible(true)]
-	public class AxgtPDFSearchPanelX : AxHost
+	[AxHost.ClsidAttribute("{0d6b0d7e-8ee4-48e9-b6e0-c421faa7be24}"), DesignTimeVisible(true)]
+	public class AxgtPDFSearchPanelX : ActiveXHost
 	{
 		/// <summary>
 		/// Set only by AttachInterfaces; stays null until the ActiveX control has been created, and
@@ -147,12 +147,12 @@ namespace AxPDFtoolkitX
 				if (ocx == null) throw new AxHost.InvalidActiveXStateException("Color", AxHost.ActiveXInvokeKind.PropertyGet);
 				// OLE colours are unsigned integers, so they are converted to and from
 				// System.Drawing.Color in both directions.
-				return AxHost.GetColorFromOleColor(ocx.Color);
+				return GetColorFromOleColor(ocx.Color);
 			}
 			set
 			{
 				if (ocx == null) throw new AxHost.InvalidActiveXStateException("Color", AxHost.ActiveXInvokeKind.PropertySet);
-				ocx.Color = AxHost.GetOleColorFromColor(value);
+				ocx.Color = GetOleColorFromColor(value);
 			}
 		}
 
@@ -214,7 +214,7 @@ namespace AxPDFtoolkitX
 			{
 				// Same fallback as Enabled: the AxHost font is used until the control can answer.
 				if (ocx != null && PropsValid())
-					return AxHost.GetFontFromIFont(ocx.Font);
+					return GetFontFromIFont(ocx.Font);
 				return base.Font;
 			}
 			set
@@ -223,7 +223,7 @@ namespace AxPDFtoolkitX
 				// once ocx exists.
 				base.Font = value;
 				if (ocx != null)
-					ocx.Font = (stdole.IFontDisp)AxHost.GetIFontFromFont(value);
+					ocx.Font = (stdole.IFontDisp)GetIFontFromFont(value);
 			}
 		}
 

@@ -17,8 +17,8 @@ namespace AxPDFtoolkitX
 	/// Enabled, which falls back to the base control.
 	/// </summary>
 	[DesignTimeVisible(true)]
-	[ClsidAttribute("{bcab6e58-0f0c-4c10-aa94-edaef277f7f3}")]
-	public class AxgtPDFViewerX : AxHost
+	[AxHost.ClsidAttribute("{bcab6e58-0f0c-4c10-aa94-edaef277f7f3}")]
+	public class AxgtPDFViewerX : ActiveXHost
 	{
 		/// <summary>
 		/// This is set only in AttachInterfaces. A failed cast there is swallowed, so this field is
@@ -36,7 +36,7 @@ namespace AxPDFtoolkitX
 		/// This is disconnected in DetachSink. If CreateSink failed it is null, and the resulting
 		/// NullReferenceException is swallowed there.
 		/// </summary>
-		private AxHost.ConnectionPointCookie cookie;
+		private ConnectionPointCookie cookie;
 
 		/// <summary>
 		/// These backing delegates are read by the RaiseOn methods. They are changed only through
@@ -229,7 +229,7 @@ namespace AxPDFtoolkitX
 				}
 				// The conversion maps an OLE colour value to a Color, which may be a system
 				// colour.
-				return AxHost.GetColorFromOleColor(ocx.Color);
+				return GetColorFromOleColor(ocx.Color);
 			}
 			set
 			{
@@ -237,7 +237,7 @@ namespace AxPDFtoolkitX
 				{
 					throw new AxHost.InvalidActiveXStateException("Color", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.Color = AxHost.GetOleColorFromColor(value);
+				ocx.Color = GetOleColorFromColor(value);
 			}
 		}
 
@@ -601,7 +601,7 @@ namespace AxPDFtoolkitX
 				{
 					throw new AxHost.InvalidActiveXStateException("VertScrollBarColor", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return AxHost.GetColorFromOleColor(ocx.VertScrollBarColor);
+				return GetColorFromOleColor(ocx.VertScrollBarColor);
 			}
 			set
 			{
@@ -609,7 +609,7 @@ namespace AxPDFtoolkitX
 				{
 					throw new AxHost.InvalidActiveXStateException("VertScrollBarColor", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.VertScrollBarColor = AxHost.GetOleColorFromColor(value);
+				ocx.VertScrollBarColor = GetOleColorFromColor(value);
 			}
 		}
 
@@ -888,7 +888,7 @@ namespace AxPDFtoolkitX
 				{
 					throw new AxHost.InvalidActiveXStateException("HorzScrollBarColor", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return AxHost.GetColorFromOleColor(ocx.HorzScrollBarColor);
+				return GetColorFromOleColor(ocx.HorzScrollBarColor);
 			}
 			set
 			{
@@ -896,7 +896,7 @@ namespace AxPDFtoolkitX
 				{
 					throw new AxHost.InvalidActiveXStateException("HorzScrollBarColor", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.HorzScrollBarColor = AxHost.GetOleColorFromColor(value);
+				ocx.HorzScrollBarColor = GetOleColorFromColor(value);
 			}
 		}
 
@@ -1193,7 +1193,7 @@ namespace AxPDFtoolkitX
 				{
 					throw new AxHost.InvalidActiveXStateException("SearchHighlightColor", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return AxHost.GetColorFromOleColor(ocx.SearchHighlightColor);
+				return GetColorFromOleColor(ocx.SearchHighlightColor);
 			}
 			set
 			{
@@ -1201,7 +1201,7 @@ namespace AxPDFtoolkitX
 				{
 					throw new AxHost.InvalidActiveXStateException("SearchHighlightColor", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.SearchHighlightColor = AxHost.GetOleColorFromColor(value);
+				ocx.SearchHighlightColor = GetOleColorFromColor(value);
 			}
 		}
 
@@ -1431,7 +1431,7 @@ namespace AxPDFtoolkitX
 				// The multicaster must exist before the connection is made, because the connection
 				// point holds it as the event sink.
 				eventMulticaster = new AxgtPDFViewerXEventMulticaster(this);
-				cookie = new AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(PDFtoolkitX.IgtPDFViewerXEvents));
+				cookie = new ConnectionPointCookie(ocx, eventMulticaster, typeof(PDFtoolkitX.IgtPDFViewerXEvents));
 			}
 			catch (Exception)
 			{

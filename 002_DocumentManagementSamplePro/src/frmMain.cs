@@ -917,6 +917,7 @@ private void InitializeComponent()
 			this.PDFDoc.Location = new System.Drawing.Point(440, 264);
 			this.PDFDoc.Name = "PDFDoc";
 			this.PDFDoc.OcxState = ((System.Windows.Forms.AxHost.State)(resources.GetObject("PDFDoc.OcxState")));
+			this.PDFDoc.OnCalcVariables += new AxPDFtoolkitX.IgtPDFDocumentXEvents_OnCalcVariablesEventHandler(this.PDFDoc_OnCalcVariables);
 			this.PDFDoc.TabIndex = 56;
 			// 
 			// PDFPrinter
@@ -1041,7 +1042,7 @@ private void btnLineAnn_Click(object sender, System.EventArgs e)
 	PDFDoc.ShowSetupDialog = false;
 	PDFDoc.OpenAfterSave = true;
 
-	PDFDoc.InsertLineAnnotation(objAnnot, 1);
+	PDFDoc.InsertLineAnnotation((gtPDFLineAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 }
 
@@ -1068,7 +1069,7 @@ private void btnTxtAnn_Click(object sender, System.EventArgs e)
 	PDFDoc.ShowSetupDialog = false;
 	PDFDoc.OpenAfterSave = true;
 
-	PDFDoc.InsertTextAnnotation(objAnnot, 1);
+	PDFDoc.InsertTextAnnotation((gtPDFTextAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 }
 
@@ -1095,7 +1096,7 @@ private void btnFreeTxtAnn_Click(object sender, System.EventArgs e)
 	// ShowSetupDialog is not set here, so it keeps whatever value the last handler gave it.
 	PDFDoc.OpenAfterSave = true;
 
-	PDFDoc.InsertFreeTextAnnotation(objAnnot, 1);
+	PDFDoc.InsertFreeTextAnnotation((gtPDFFreeTextAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 }
 
@@ -1123,7 +1124,7 @@ private void btnInkAnn_Click(object sender, System.EventArgs e)
 	PDFDoc.ShowSetupDialog = false;
 	PDFDoc.OpenAfterSave = true;
 
-	PDFDoc.InsertInkAnnotation(objAnnot, 1);
+	PDFDoc.InsertInkAnnotation((gtPDFInkAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 
 	// Sets the unit back to centimeters because every handler shares this one control, and
@@ -1157,7 +1158,7 @@ private void btnLinkAnn_Click(object sender, System.EventArgs e)
 
 	PDFDoc.ShowSetupDialog = false;
 	PDFDoc.OpenAfterSave = true;
-	PDFDoc.InsertLinkAnnotation(objAnnot, 1);
+	PDFDoc.InsertLinkAnnotation((gtPDFLinkAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 }
 
@@ -1179,7 +1180,7 @@ private void btnCrtAnn_Click(object sender, System.EventArgs e)
 
 	PDFDoc.ShowSetupDialog = false;
 	PDFDoc.OpenAfterSave = true;
-	PDFDoc.InsertCaretAnnotation(objAnnot, 1);
+	PDFDoc.InsertCaretAnnotation((gtPDFCaretAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 }
 
@@ -1204,7 +1205,7 @@ private void btnCirAnn_Click(object sender, System.EventArgs e)
 
 	PDFDoc.ShowSetupDialog = false;
 	PDFDoc.OpenAfterSave = true;
-	PDFDoc.InsertCircleAnnotation(objAnnot, 1);
+	PDFDoc.InsertCircleAnnotation((gtPDFCircleAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 }
 
@@ -1229,7 +1230,7 @@ private void btnMarkUpAnn_Click(object sender, System.EventArgs e)
 
 	PDFDoc.ShowSetupDialog = false;
 	PDFDoc.OpenAfterSave = true;
-	PDFDoc.InsertMarkUpAnnotation(objAnnot, 1);
+	PDFDoc.InsertMarkUpAnnotation((gtPDFMarkUpAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 }
 
@@ -1252,7 +1253,7 @@ private void btnSqrAnn_Click(object sender, System.EventArgs e)
 
 	PDFDoc.ShowSetupDialog = false;
 	PDFDoc.OpenAfterSave = true;
-	PDFDoc.InsertSquareAnnotation(objAnnot, 1);
+	PDFDoc.InsertSquareAnnotation((gtPDFSquareAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 }
 
@@ -1273,7 +1274,7 @@ private void btnStmAnn_Click(object sender, System.EventArgs e)
 
 	PDFDoc.ShowSetupDialog = false;
 	PDFDoc.OpenAfterSave = true;
-	PDFDoc.InsertStampAnnotation(objAnnot, 1);
+	PDFDoc.InsertStampAnnotation((gtPDFStampAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 }
 
@@ -1296,7 +1297,7 @@ private void btnPolyLineAnn_Click(object sender, System.EventArgs e)
 
 	PDFDoc.ShowSetupDialog = false;
 	PDFDoc.OpenAfterSave = true;
-	PDFDoc.InsertPolylineAnnotation(objAnnot, 1);
+	PDFDoc.InsertPolylineAnnotation((gtPDFPolylineAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 }
 
@@ -1322,7 +1323,7 @@ private void btnPolygonAnn_Click(object sender, System.EventArgs e)
 
 	PDFDoc.ShowSetupDialog = false;
 	PDFDoc.OpenAfterSave = true;
-	PDFDoc.InsertPolygonAnnotation(objAnnot, 1);
+	PDFDoc.InsertPolygonAnnotation((gtPDFPolygonAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 }
 
@@ -1359,7 +1360,7 @@ private void btnMetadata_Click(object sender, System.EventArgs e)
 	objMetadata.Schema = TxgtCustomInfoSchema.cisUri;
 
 	PDFDoc.LoadFromFile(InputFile2);
-	PDFDoc.AddCustomPDFInfo(objMetadata);
+	PDFDoc.AddCustomPDFInfo((gtCustomPDFInfoX)objMetadata);
 	PDFDoc.SaveToFile(OutputFile);
 }
 
@@ -1424,7 +1425,7 @@ private void btnThumb_Click(object sender, System.EventArgs e)
 		n1 = System.Runtime.InteropServices.Marshal.UnsafeAddrOfPinnedArrayElement(buffer, 0).ToInt64();
 		// Each image goes to its own page: the BMP to page 1 and the two JPEGs below to pages 2
 		// and 3.
-		PDFDoc.AddThumbnailByStream(1, (int)n1, (int)n, TxgtImageType.itBMP);
+		PDFDoc.AddThumbnailByStream(1, n1, (int)n, TxgtImageType.itBMP);
 	}
 
 	using (System.IO.MemoryStream ms = new System.IO.MemoryStream())
@@ -1433,7 +1434,7 @@ private void btnThumb_Click(object sender, System.EventArgs e)
 		buffer = ms.GetBuffer();
 		n = buffer.Length;
 		n1 = System.Runtime.InteropServices.Marshal.UnsafeAddrOfPinnedArrayElement(buffer, 0).ToInt64();
-		PDFDoc.AddThumbnailByStream(2,  (int)n1, (int)n, TxgtImageType.itJPEG);
+		PDFDoc.AddThumbnailByStream(2, n1, (int)n, TxgtImageType.itJPEG);
 	}
 
 	using (System.IO.MemoryStream ms = new System.IO.MemoryStream())
@@ -1442,7 +1443,7 @@ private void btnThumb_Click(object sender, System.EventArgs e)
 		buffer = ms.GetBuffer();
 		n = buffer.Length;
 		n1 = System.Runtime.InteropServices.Marshal.UnsafeAddrOfPinnedArrayElement(buffer, 0).ToInt64();
-		PDFDoc.AddThumbnailByStream(3, (int)n1, (int)n, TxgtImageType.itJPEG);
+		PDFDoc.AddThumbnailByStream(3, n1, (int)n, TxgtImageType.itJPEG);
 	}
 
 	// Opens the saved file with the thumbnail pane showing, so the added thumbnails are visible
@@ -1663,8 +1664,8 @@ private void btnAddDocAct_Click(object sender, System.EventArgs e)
 	objCloseAction.JavaScript = "app.alert(\"Additional Doc Action Before Doc Closes\")";
 
 	objDocAction.SetJavaScriptAction(objJsAction);
-	// The additional action is registered for the dlOpenDoc trigger.
-	objDocAction.SetAddtionalAction(objCloseAction, TxgtDocActionTriggers.dlOpenDoc);
+	// The additional action is registered for the will-close trigger.
+	objDocAction.SetAddtionalAction(objCloseAction, TxgtDocActionTriggers.DocWillClose);
 
 	PDFDoc.AddDocumentLevelAction(objDocAction);
 
@@ -1986,7 +1987,7 @@ private void btnPushBtn_Click(object sender, System.EventArgs e)
 	objPushBtn.JavaScript = "app.alert(\"hi\")";
 	objPushBtn.SetRect(200, 300, 500, 350);
 
-	PDFDoc.AddPushButton(objPushBtn, 1);	
+	PDFDoc.AddPushButton((gtPDFFormPushButtonX)objPushBtn, 1);	
 	PDFDoc.SaveToFile(OutputFile);
 }
 

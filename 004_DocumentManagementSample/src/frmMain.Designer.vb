@@ -165,6 +165,7 @@ Partial Class frmMain
         Me.pictureBox3 = New System.Windows.Forms.PictureBox
         Me.pictureBox2 = New System.Windows.Forms.PictureBox
         Me.PDFDoc = New AxPDFtoolkitX.AxgtPDFDocumentX
+        Me.PDFPrinter = New AxPDFtoolkitX.AxgtPDFPrinterX
         Me.tsAllFeatures.SuspendLayout()
         Me.tsDocumentManagement.SuspendLayout()
         Me.gbDocMgt.SuspendLayout()
@@ -177,6 +178,7 @@ Partial Class frmMain
         Me.tsProPlusFeatures.SuspendLayout()
         Me.gbProPlusFeatures.SuspendLayout()
         CType(Me.PDFDoc, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PDFPrinter, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'pictureBox1
@@ -823,6 +825,7 @@ Partial Class frmMain
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(576, 293)
+        Me.Controls.Add(Me.PDFPrinter)
         Me.Controls.Add(Me.PDFDoc)
         Me.Controls.Add(Me.pictureBox1)
         Me.Controls.Add(Me.tsAllFeatures)
@@ -846,6 +849,7 @@ Partial Class frmMain
         Me.tsProPlusFeatures.ResumeLayout(False)
         Me.gbProPlusFeatures.ResumeLayout(False)
         CType(Me.PDFDoc, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PDFPrinter, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
