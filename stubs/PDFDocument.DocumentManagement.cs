@@ -15,7 +15,6 @@ namespace PDFtoolkitX.Stubs {
         public void SetPageMode(TxgtPageMode pageMode) { throw new NotSupportedException(); }
         public gtPDFOutlineX CreateNewBookmark(string title, gtPDFDestinationX destination, gtBookmarkAttributeX outLineAttribute) { throw new NotSupportedException(); }
         public void AddThumbnailByStream(int page, long stream, int streamSize, TxgtImageType imageType) { throw new NotSupportedException(); }
-        public void DecompressDocument() { throw new NotSupportedException(); }
         public void CompressDocument(TxgtCompressionFilter compressionType, TxgtCompressionLevel compressionLevel) { throw new NotSupportedException(); }
         public void MergeDocs(object docList) { throw new NotSupportedException(); }
         public void RemoveExistingDocActions(TxgtDocActionTriggers aTriggerType) { throw new NotSupportedException(); }

@@ -2,6 +2,7 @@ namespace PDFtoolkitX.Stubs {
     using System;
 
     public partial class PDFDocument {
+        public void DecompressDocument() { throw new NotSupportedException(); }
         public void AddCheckBox(gtPDFFormCheckBoxX item, int page) { throw new NotSupportedException(); }
         public void AddRadioButton(gtPDFFormRadioButtonX item, int page) { throw new NotSupportedException(); }
         public void AddPushButton(gtPDFFormPushButtonX item, int page) { throw new NotSupportedException(); }
