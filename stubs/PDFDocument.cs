@@ -68,7 +68,16 @@ namespace PDFtoolkitX.Stubs {
         public void SaveToFile(string fileName) {
             SaveFormFields();
             SaveDocumentManagement();
-            Doc.Save(fileName);
+            var saved = new MemoryStream();
+            Doc.Save(saved, false);
+            File.WriteAllBytes(fileName, saved.ToArray());
+            // PDFsharp does not change a saved document again: later changes go to the saved file.
+            try {
+                Doc = PdfReader.Open(new MemoryStream(saved.ToArray()), PdfDocumentOpenMode.Modify);
+                Source = saved.ToArray();
+            }
+            catch (PdfReaderException) {
+            }
             if (OpenAfterSave)
                 // Stand-in for the desktop's PDF reader.
                 Console.WriteLine("PDF reader: " + fileName);
