@@ -1127,10 +1127,10 @@ private void btnInkAnn_Click(object sender, System.EventArgs e)
 	PDFDoc.InsertInkAnnotation((gtPDFInkAnnotationX)objAnnot, 1);
 	PDFDoc.SaveToFile(OutputFile);
 
-	// Sets the unit back to centimeters because every handler shares this one control, and
+	// Sets the unit back to points because every handler shares this one control, and
 	// coordinates in later handlers are read in whatever unit was left set. If loading or saving
 	// throws, this reset does not run.
-	PDFDoc.MeasurementUnit = TxgtMeasurementUnit.muCentimeter;
+	PDFDoc.MeasurementUnit = TxgtMeasurementUnit.muPoint;
 }
 
 private void btnLinkAnn_Click(object sender, System.EventArgs e)
