@@ -1775,9 +1775,9 @@ private void btnInsBlkPg_Click(object sender, System.EventArgs e)
 	// The size is given in inches: 8.35 in × 72 = 601.2 pt wide and 11.31 in × 72 ≈ 814.3 pt tall.
 	PDFDoc.InsertBlankPageAt(1, 8.35 , 11.31);
 	PDFDoc.SaveToFile(OutputFile);
-	// Sets the unit back to centimeters so later handlers do not inherit inches. An exception
+	// Sets the unit back to points so later handlers do not inherit inches. An exception
 	// before this line leaves the control in inches.
-	PDFDoc.MeasurementUnit = TxgtMeasurementUnit.muCentimeter;
+	PDFDoc.MeasurementUnit = TxgtMeasurementUnit.muPoint;
 }
 
 private void btnAddPgAct_Click(object sender, System.EventArgs e)

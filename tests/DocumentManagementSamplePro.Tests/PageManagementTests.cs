@@ -186,10 +186,10 @@ namespace DocumentManagementSamplePro.Tests
 
         /// <summary>
         /// The control keeps its MeasurementUnit between clicks: after Insert Blank Page sets it
-        /// back to centimetres, Crop Pages reads its numbers in centimetres.
+        /// back from inches to points, Crop Pages reads its numbers in points.
         /// </summary>
         [Fact]
-        public void CropPagesAfterInsertBlankPageReadsCentimetres()
+        public void CropPagesAfterInsertBlankPageReadsPoints()
         {
             File.Delete("Output.pdf");
             Form form = Driver.Start();
@@ -201,8 +201,7 @@ namespace DocumentManagementSamplePro.Tests
             });
             using (var doc = PdfDocument.Open("Output.pdf"))
             {
-                double cm = 72 / 2.54;
-                Assert.Equal(new[] { 300 * cm, 842 - 900 * cm, 800 * cm, 842 - 400 * cm }.Select(v => Math.Round(v)),
+                Assert.Equal(new[] { 300.0, 842 - 900, 800, 842 - 400 }.Select(v => Math.Round(v)),
                     Numbers(doc.GetPage(1).Dictionary.Data["CropBox"]).Select(v => Math.Round(v)));
             }
         }
