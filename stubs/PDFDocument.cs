@@ -70,6 +70,7 @@ namespace PDFtoolkitX.Stubs {
             SaveDocumentManagement();
             var saved = new MemoryStream();
             Doc.Save(saved, false);
+            SavedDocumentManagement(saved);
             File.WriteAllBytes(fileName, saved.ToArray());
             // PDFsharp does not change a saved document again: later changes go to the saved file.
             try {
@@ -87,6 +88,7 @@ namespace PDFtoolkitX.Stubs {
         partial void ResetPageManagement();
         partial void ResetFormFields();
         partial void SaveDocumentManagement();
+        partial void SavedDocumentManagement(MemoryStream saved);
         partial void SaveFormFields();
 
         public int GetPageCount() {

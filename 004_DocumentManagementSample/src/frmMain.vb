@@ -202,10 +202,10 @@ Public Class frmMain
 
         Dim javascriptAction1 As gtPDFJavaScriptActionX
         javascriptAction1 = PDFDoc.CreatePDFJavaScriptAction()
-        javascriptAction1.JavaScript = "app.alert(\'Hello Team Fabrikam.\')"
+        javascriptAction1.JavaScript = "app.alert('Hello Team Fabrikam.')"
         Dim javascriptAction2 As gtPDFJavaScriptActionX
         javascriptAction2 = PDFDoc.CreatePDFJavaScriptAction()
-        javascriptAction2.JavaScript = "app.alert(\'Hello Fabrikam Team.\')"
+        javascriptAction2.JavaScript = "app.alert('Hello Fabrikam Team.')"
 
         Dim bm1 As gtPDFOutlineX
         Dim bm2 As gtPDFOutlineX
