@@ -50,7 +50,8 @@ namespace PDFtoolkitX.Stubs {
 
         /// <summary>
         /// PDFsharp writes its own XMP metadata stream on every save; the custom entries are added
-        /// to that stream in the saved file, and the offsets after it moved.
+        /// to that stream in the saved bytes (read one character per byte), and the file offsets
+        /// after it are moved on.
         /// </summary>
         partial void SavedDocumentManagement(MemoryStream saved) {
             if (customInfos.Count == 0)
@@ -223,8 +224,8 @@ namespace PDFtoolkitX.Stubs {
         }
 
         /// <summary>
-        /// Encodes the page content streams with the filter: LZW, or Flate at the level, which
-        /// PDFsharp applies when it saves.
+        /// Encodes the page content streams with the filter: LZW, or Flate, which PDFsharp applies
+        /// when it saves, at its best compression (clMaximum, the one level there is).
         /// </summary>
         public void CompressDocument(TxgtCompressionFilter compressionType, TxgtCompressionLevel compressionLevel) {
             Doc.Options.FlateEncodeMode = PdfFlateEncodeMode.BestCompression;
