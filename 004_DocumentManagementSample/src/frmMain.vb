@@ -246,7 +246,7 @@ Public Class frmMain
 
     Private Sub btnWatermark_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWatermark.Click
         PDFDoc.LoadFromFile(InputFile1)
-        PDFDoc.MeasurementUnit = TxgtMeasurementUnit.TxMeasurementCenitmeter
+        PDFDoc.MeasurementUnit = TxgtMeasurementUnit.TxMeasurementPoint
         Dim objTextWatermark As gtTextWatermarkTemplateX
         objTextWatermark = PDFDoc.GetTextWatermark()
         objTextWatermark.Text = "Confidential"
@@ -279,7 +279,7 @@ Public Class frmMain
 
     Private Sub btnUsrVar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUsrVar.Click
         PDFDoc.LoadFromFile(InputFile1)
-        PDFDoc.MeasurementUnit = TxgtMeasurementUnit.TxMeasurementCenitmeter
+        PDFDoc.MeasurementUnit = TxgtMeasurementUnit.TxMeasurementPoint
         Dim objTextWatermark As gtTextWatermarkTemplateX
         objTextWatermark = PDFDoc.GetTextWatermark()
         ' <%PageNo%>, <%totPage%> and <%Longdate%> are placeholders the component fills in for

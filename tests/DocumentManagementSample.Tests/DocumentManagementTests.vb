@@ -193,12 +193,8 @@ Public Class DocumentManagementTests
         End Using
     End Sub
 
-    ''' <summary>
-    ''' The handler sets centimetres, so Y = 100 puts the text 100 cm above the page's bottom, far
-    ''' above the page.
-    ''' </summary>
     <Fact>
-    Public Sub VariablesInWatermarkFillInEachPageCentredOneHundredCentimetresUp()
+    Public Sub VariablesInWatermarkFillInEachPageCentredOneHundredPointsUp()
         Driver.Job("btnUsrVar")
         Using doc = PdfDocument.Open("Output.pdf")
             For Each page In doc.GetPages()
@@ -208,7 +204,7 @@ Public Class DocumentManagementTests
                 Dim color = mark(0).FillColor.ToRGBValues()
                 Assert.Equal((0.502, 0.0, 0.0), (Math.Round(color.r, 3), color.g, color.b))
                 Assert.InRange((mark(0).StartBaseLine.X + mark.Last().EndBaseLine.X) / 2, 296.5, 298.5)
-                Assert.InRange(mark(0).StartBaseLine.Y, 100 * 72 / 2.54, 100 * 72 / 2.54 + 6)
+                Assert.InRange(mark(0).StartBaseLine.Y, 100, 106)
             Next
         End Using
     End Sub
