@@ -20,6 +20,18 @@ namespace PDFtoolkitX.Stubs {
         public bool ActivateLicense(string licenseKey) { return false; }
 
         public void AboutBox() { throw new NotSupportedException(); }
-        public void PrintDoc() { throw new NotSupportedException(); }
+
+        /// <summary>
+        /// Prints pages FromPage to ToPage in Copies copies, one copy after the other when
+        /// Collate is set, else each page Copies times in a row. The stand-in shows no setup
+        /// dialog.
+        /// </summary>
+        public void PrintDoc() {
+            int copies = Math.Max(Copies, 1);
+            for (int copy = 0; copy < (Collate ? copies : 1); copy++)
+                for (int page = FromPage; page <= ToPage; page++)
+                    for (int time = 0; time < (Collate ? 1 : copies); time++)
+                        Console.WriteLine("Printing page " + page);
+        }
     }
 }

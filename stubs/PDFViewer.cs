@@ -1,15 +1,33 @@
 // Stand-in for the component's viewer control. Page rendering is a renderer and is not rebuilt:
-// the viewer keeps its document, page number and zoom.
+// the viewer keeps its document, page number and zoom, and draws nothing.
 namespace PDFtoolkitX.Stubs {
     using System;
 
     [System.Runtime.InteropServices.Guid("bcab6e58-0f0c-4c10-aa94-edaef277f7f3")]
     public class PDFViewer : ComponentStandIn, gtPDFViewerX {
+        private bool active;
+
+        public PDFViewer() {
+            Zoom = 100;
+        }
+
         public int PageNo { get; set; }
         public bool IsFirst { get; set; }
         public bool IsLast { get; set; }
         public string About { get; set; }
-        public bool Active { get; set; }
+
+        /// <summary>
+        /// Activating the viewer shows the first page of its document.
+        /// </summary>
+        public bool Active {
+            get { return active; }
+            set {
+                active = value;
+                if (value)
+                    PageNo = 1;
+            }
+        }
+
         public TxBevelKind BevelKind { get; set; }
         public TxBevelCut BevelInner { get; set; }
         public TxBevelCut BevelOuter { get; set; }
@@ -67,11 +85,32 @@ namespace PDFtoolkitX.Stubs {
         public void EnableAutoRange() { throw new NotSupportedException(); }
         public void DisableAutoRange() { throw new NotSupportedException(); }
         public float GetStandardZoomValue(TxgtPDFStdZoomType zoomType) { throw new NotSupportedException(); }
-        public void PrintDoc() { throw new NotSupportedException(); }
-        public void Prior() { throw new NotSupportedException(); }
-        public void Next() { throw new NotSupportedException(); }
-        public void Last() { throw new NotSupportedException(); }
+
+        /// <summary>
+        /// Prints every page of the document once.
+        /// </summary>
+        public void PrintDoc() {
+            new PDFPrinter { PDFDocument = PDFDocument, Copies = 1, FromPage = 1, ToPage = PDFDocument.GetPageCount() }.PrintDoc();
+        }
+
+        public void Prior() {
+            if (PageNo > 1)
+                PageNo--;
+        }
+
+        public void Next() {
+            if (PageNo < PDFDocument.GetPageCount())
+                PageNo++;
+        }
+
+        public void Last() {
+            PageNo = PDFDocument.GetPageCount();
+        }
+
         public void GoToPage(int aPageNo) { throw new NotSupportedException(); }
-        public void First() { throw new NotSupportedException(); }
+
+        public void First() {
+            PageNo = 1;
+        }
     }
 }
