@@ -1,6 +1,5 @@
 namespace PDFtoolkitX.Stubs {
     using System;
-    using System.Drawing;
     using System.Globalization;
     using System.Linq;
     using PdfSharp.Pdf;
@@ -167,13 +166,8 @@ namespace PDFtoolkitX.Stubs {
             internal override void Write(PDFDocument owner, PdfPage page, PdfDictionary.DictionaryElements e) {
                 base.Write(owner, page, e);
                 e["/DA"] = new PdfString(string.Format(CultureInfo.InvariantCulture, "/{0} {1} Tf {2} rg {3} RG",
-                    FreeTextFont.Name.Replace(" ", "#20"), FreeTextFont.Size, Operands(TextColor), Operands(BorderColor)));
+                    FreeTextFont.Name.Replace(" ", "#20"), FreeTextFont.Size, ColorOperands(TextColor), ColorOperands(BorderColor)));
                 e["/Q"] = new PdfInteger((int)FreeTextAlignment);
-            }
-
-            private static string Operands(uint oleColor) {
-                Color c = ColorTranslator.FromOle((int)oleColor);
-                return string.Format(CultureInfo.InvariantCulture, "{0:0.###} {1:0.###} {2:0.###}", c.R / 255.0, c.G / 255.0, c.B / 255.0);
             }
         }
 

@@ -161,9 +161,7 @@ namespace PDFtoolkitX.Stubs {
                 Alignment = textWatermark.HorizPos == TxgtHorizontalPosition.hpLeft ? XStringAlignment.Near : XStringAlignment.Center,
                 LineAlignment = textWatermark.VertPos == TxgtVerticalPosition.vpBottom ? XLineAlignment.Far : XLineAlignment.Center
             };
-            Color stroke = ColorTranslator.FromOle((int)textWatermark.StrokeColor);
-            string textState = string.Format(CultureInfo.InvariantCulture, "BT\n{0:0.###} {1:0.###} {2:0.###} RG\n{3} Tr\n",
-                stroke.R / 255.0, stroke.G / 255.0, stroke.B / 255.0, (int)textWatermark.RenderMode);
+            string textState = "BT\n" + ColorOperands(textWatermark.StrokeColor) + " RG\n" + (int)textWatermark.RenderMode + " Tr\n";
             for (int number = 1; number <= Doc.PageCount; number++) {
                 PdfPage page = Doc.Pages[number - 1];
                 double x = textWatermark.HorizPos == TxgtHorizontalPosition.hpLeft ? Pt(textWatermark.X) : page.Width.Point / 2;
@@ -318,11 +316,8 @@ namespace PDFtoolkitX.Stubs {
                 if (MergeOptions.IncludeOutlines)
                     CopyOutlines(source.Outlines, merged.Outlines, pages);
             }
-            var saved = new MemoryStream();
-            merged.Save(saved, false);
             ResetDocument();
-            Source = saved.ToArray();
-            Doc = PdfReader.Open(new MemoryStream(Source), PdfDocumentOpenMode.Modify);
+            Open(Bytes(merged));
         }
 
         private static void CopyOutlines(PdfOutlineCollection from, PdfOutlineCollection to, Dictionary<PdfPage, PdfPage> pages) {

@@ -167,7 +167,7 @@ namespace PDFtoolkitX.Stubs {
         }
 
         public bool IsFormFieldReadOnlyByIndex(int fieldNo) {
-            return (Fields()[fieldNo].Elements.GetInteger("/Ff") & ReadOnlyFlag) != 0;
+            return new DocumentField(Fields()[fieldNo]).ReadOnly;
         }
 
         public void SetFormFieldValueByName(string fieldName, string fieldValue) {
@@ -390,12 +390,7 @@ namespace PDFtoolkitX.Stubs {
             mk.Elements["/BG"] = ColorArray(Doc, background);
             mk.Elements["/BC"] = ColorArray(Doc, border);
             widget.Elements["/MK"] = mk;
-            PdfArray annots = target.Elements.GetArray("/Annots");
-            if (annots == null) {
-                annots = new PdfArray(Doc);
-                target.Elements["/Annots"] = annots;
-            }
-            annots.Elements.Add(widget.Reference);
+            AddAnnotation(target, widget);
             return mk;
         }
 
@@ -439,8 +434,7 @@ namespace PDFtoolkitX.Stubs {
         }
 
         private static string SymbolAppearance(double size, uint color) {
-            System.Drawing.Color c = System.Drawing.ColorTranslator.FromOle((int)color);
-            return string.Format(CultureInfo.InvariantCulture, "/ZaDb {0} Tf {1:0.###} {2:0.###} {3:0.###} rg", size, c.R / 255.0, c.G / 255.0, c.B / 255.0);
+            return string.Format(CultureInfo.InvariantCulture, "/ZaDb {0} Tf {1} rg", size, ColorOperands(color));
         }
 
         /// <summary>

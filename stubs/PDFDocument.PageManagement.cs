@@ -87,13 +87,7 @@ namespace PDFtoolkitX.Stubs {
             annotation.Elements["/Name"] = new PdfName("/PushPin");
             annotation.Elements["/C"] = ColorArray(Doc, attachment.IconColor);
             Doc.Internals.AddObject(annotation);
-
-            PdfArray annotations = target.Elements.GetArray("/Annots");
-            if (annotations == null) {
-                annotations = new PdfArray(Doc);
-                target.Elements["/Annots"] = annotations;
-            }
-            annotations.Elements.Add(annotation.Reference);
+            AddAnnotation(target, annotation);
         }
 
         /// <summary>
@@ -162,12 +156,8 @@ namespace PDFtoolkitX.Stubs {
         /// and opened again first.
         /// </summary>
         private void Join(int to, int from, bool sideBySide) {
-            byte[] saved;
-            using (var stream = new MemoryStream()) {
-                Doc.Save(stream, false);
-                saved = stream.ToArray();
-            }
-            Doc = PdfReader.Open(new MemoryStream(saved), PdfDocumentOpenMode.Modify);
+            byte[] saved = Bytes(Doc);
+            Open(saved);
             XPdfForm form = XPdfForm.FromStream(new MemoryStream(saved));
             form.PageNumber = to;
             double width = form.PointWidth, height = form.PointHeight;

@@ -47,14 +47,27 @@ namespace PDFtoolkitX.Stubs {
         public bool LoadFromFile(string fileName) {
             ResetDocument();
             try {
-                Source = File.ReadAllBytes(fileName);
-                Doc = PdfReader.Open(new MemoryStream(Source), PdfDocumentOpenMode.Modify);
+                Open(File.ReadAllBytes(fileName));
                 return true;
             }
             catch (Exception) {
-                Source = null;
                 return false;
             }
+        }
+
+        /// <summary>
+        /// Goes on with the document these bytes hold. PDFsharp does not change a document once it
+        /// is saved, so work that saves goes on from the saved bytes.
+        /// </summary>
+        internal void Open(byte[] bytes) {
+            Doc = PdfReader.Open(new MemoryStream(bytes), PdfDocumentOpenMode.Modify);
+            Source = bytes;
+        }
+
+        internal static byte[] Bytes(PdfDocument doc) {
+            var saved = new MemoryStream();
+            doc.Save(saved, false);
+            return saved.ToArray();
         }
 
         public void ResetDocument() {
@@ -72,10 +85,8 @@ namespace PDFtoolkitX.Stubs {
             Doc.Save(saved, false);
             SavedDocumentManagement(saved);
             File.WriteAllBytes(fileName, saved.ToArray());
-            // PDFsharp does not change a saved document again: later changes go to the saved file.
             try {
-                Doc = PdfReader.Open(new MemoryStream(saved.ToArray()), PdfDocumentOpenMode.Modify);
-                Source = saved.ToArray();
+                Open(saved.ToArray());
             }
             catch (PdfReaderException) {
             }
@@ -178,6 +189,26 @@ namespace PDFtoolkitX.Stubs {
         internal static PdfArray ColorArray(PdfDocument doc, uint oleColor) {
             Color c = ColorTranslator.FromOle((int)oleColor);
             return new PdfArray(doc, new PdfReal(c.R / 255.0), new PdfReal(c.G / 255.0), new PdfReal(c.B / 255.0));
+        }
+
+        /// <summary>
+        /// An OLE colour as the "r g b" operands of a PDF colour operator.
+        /// </summary>
+        internal static string ColorOperands(uint oleColor) {
+            Color c = ColorTranslator.FromOle((int)oleColor);
+            return string.Format(CultureInfo.InvariantCulture, "{0:0.###} {1:0.###} {2:0.###}", c.R / 255.0, c.G / 255.0, c.B / 255.0);
+        }
+
+        /// <summary>
+        /// Adds an annotation dictionary to the page's annotations.
+        /// </summary>
+        internal void AddAnnotation(PdfPage page, PdfDictionary annotation) {
+            PdfArray annotations = page.Elements.GetArray("/Annots");
+            if (annotations == null) {
+                annotations = new PdfArray(Doc);
+                page.Elements["/Annots"] = annotations;
+            }
+            annotations.Elements.Add(annotation.Reference);
         }
 
         /// <summary>
