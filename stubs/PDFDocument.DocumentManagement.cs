@@ -214,9 +214,7 @@ namespace PDFtoolkitX.Stubs {
         public void AddThumbnailByStream(int page, long stream, int streamSize, TxgtImageType imageType) {
             var bytes = new byte[streamSize];
             Marshal.Copy(new IntPtr(stream), bytes, 0, streamSize);
-            // A BMP file gives its own length; callers may pass a larger buffer.
-            int length = imageType == TxgtImageType.itBMP ? BitConverter.ToInt32(bytes, 2) : streamSize;
-            var image = new PdfImage(Doc, XImage.FromStream(new MemoryStream(bytes, 0, length)));
+            var image = new PdfImage(Doc, XImage.FromStream(new MemoryStream(bytes)));
             Doc.Internals.AddObject(image);
             Doc.Pages[page - 1].Elements["/Thumb"] = image.Reference;
         }

@@ -132,6 +132,12 @@ namespace PDFtoolkitX.Stubs {
             field.Elements["/DV"] = new PdfString(text.DefaultValue);
             if (text.MaxLength > 0)
                 field.Elements["/MaxLen"] = new PdfInteger(text.MaxLength);
+            if (text.JavaScript != null) {
+                // The field's action runs as the cursor enters it (/E) or as its value is formatted (/F).
+                var actions = new PdfDictionary(Doc);
+                actions.Elements[text.TriggerType == TxgtFormFieldActionTriggers.OnFieldFormat ? "/F" : "/E"] = text.JavaScript.ToPdf(this);
+                field.Elements["/AA"] = actions;
+            }
         }
 
         public gtPDFFormCheckBoxX CreateCheckBox() {
@@ -498,7 +504,12 @@ namespace PDFtoolkitX.Stubs {
             public void SetGoToAction(IgtPDFGoToActionX Action) { throw new NotSupportedException(); }
             public void SetGoToRAction(gtPDFGoToRActionX Action) { throw new NotSupportedException(); }
             public void SetLaunchAction(gtPDFLaunchActionX Action) { throw new NotSupportedException(); }
-            public void SetJavaScriptAction(gtPDFJavaScriptActionX Action) { throw new NotSupportedException(); }
+            internal Action JavaScript;
+
+            public void SetJavaScriptAction(gtPDFJavaScriptActionX action) {
+                JavaScript = (Action)action;
+            }
+
             public void SetURIAction(gtPDFURIActionX Action) { throw new NotSupportedException(); }
         }
 

@@ -266,7 +266,8 @@ namespace Document_Management_Sample_Pro
             //Prepare PDF doc from which data needs to be collected
             PDFDoc.LoadFromFile(SourcePDF);
 
-            // ListView1 is never cleared, so every click appends another full set of rows.
+            // Each click lists the fields afresh.
+            ListView1.Items.Clear();
             ListViewItem lvi;
             Array AllowedValues;
             PDFtoolkitX.gtFormFieldX field;

@@ -1063,8 +1063,8 @@ private void btnTxtAnn_Click(object sender, System.EventArgs e)
 	objAnnot.Open = true;
 	objAnnot.BorderHorizontalCornerRadius = 25;
 	objAnnot.BorderVerticalCornerRadius = 20;
-	// The annotation is inserted with the hidden flag set.
-	objAnnot.AnnotationFlag = TxgtAnnotationFlag.atHidden;
+	// Invisible hides only annotations of unknown types, so this Text annotation still shows.
+	objAnnot.AnnotationFlag = TxgtAnnotationFlag.Invisible;
 
 	PDFDoc.ShowSetupDialog = false;
 	PDFDoc.OpenAfterSave = true;
@@ -1420,30 +1420,36 @@ private void btnThumb_Click(object sender, System.EventArgs e)
 	using(System.IO.MemoryStream ms = new System.IO.MemoryStream())
 	{
 		pictureBox1.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Bmp);
-		buffer = ms.GetBuffer();
+		buffer = ms.ToArray();
 		n = buffer.Length;
+		System.Runtime.InteropServices.GCHandle pin = System.Runtime.InteropServices.GCHandle.Alloc(buffer, System.Runtime.InteropServices.GCHandleType.Pinned);
 		n1 = System.Runtime.InteropServices.Marshal.UnsafeAddrOfPinnedArrayElement(buffer, 0).ToInt64();
 		// Each image goes to its own page: the BMP to page 1 and the two JPEGs below to pages 2
 		// and 3.
 		PDFDoc.AddThumbnailByStream(1, n1, (int)n, TxgtImageType.itBMP);
+		pin.Free();
 	}
 
 	using (System.IO.MemoryStream ms = new System.IO.MemoryStream())
 	{
 		pictureBox2.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg);
-		buffer = ms.GetBuffer();
+		buffer = ms.ToArray();
 		n = buffer.Length;
+		System.Runtime.InteropServices.GCHandle pin = System.Runtime.InteropServices.GCHandle.Alloc(buffer, System.Runtime.InteropServices.GCHandleType.Pinned);
 		n1 = System.Runtime.InteropServices.Marshal.UnsafeAddrOfPinnedArrayElement(buffer, 0).ToInt64();
 		PDFDoc.AddThumbnailByStream(2, n1, (int)n, TxgtImageType.itJPEG);
+		pin.Free();
 	}
 
 	using (System.IO.MemoryStream ms = new System.IO.MemoryStream())
 	{
 		pictureBox3.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg);
-		buffer = ms.GetBuffer();
+		buffer = ms.ToArray();
 		n = buffer.Length;
+		System.Runtime.InteropServices.GCHandle pin = System.Runtime.InteropServices.GCHandle.Alloc(buffer, System.Runtime.InteropServices.GCHandleType.Pinned);
 		n1 = System.Runtime.InteropServices.Marshal.UnsafeAddrOfPinnedArrayElement(buffer, 0).ToInt64();
 		PDFDoc.AddThumbnailByStream(3, n1, (int)n, TxgtImageType.itJPEG);
+		pin.Free();
 	}
 
 	// Opens the saved file with the thumbnail pane showing, so the added thumbnails are visible
@@ -1844,6 +1850,7 @@ private void btnTXTFLD_Click(object sender, System.EventArgs e)
 
 	// Selects the trigger for the field's action: the cursor entering the field.
 	objTextField.TriggerType = TxgtFormFieldActionTriggers.ffOnCursorEnter;
+	objTextField.SetJavaScriptAction(objJsAction);
 
 	PDFDoc.AddTextField(objTextField, 1);	
 	PDFDoc.SaveToFile(OutputFile);
@@ -2015,12 +2022,14 @@ private void btnGet_n_SetMethods_Click(object sender, System.EventArgs e)
 {
 	frmFormFill frmFill = new frmFormFill(PDFDoc, false);
 	frmFill.ShowDialog();
+	frmFill.Dispose();
 }
 
 private void btnGet_n_SetAttrib_Click(object sender, System.EventArgs e)
 {
 	frmFormFill frmFill = new frmFormFill(PDFDoc, true);
 	frmFill.ShowDialog();
+	frmFill.Dispose();
 }
 
 private void btnActLinks_Click(object sender, System.EventArgs e)

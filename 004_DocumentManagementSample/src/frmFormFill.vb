@@ -35,9 +35,9 @@ Public Class frmFormFill
 		Dim AllowedValues As String
 		Dim FormField As gtFormFieldX
 		
-		' The file is reloaded on every click. Rows are added to whatever the list already
-		' holds.
+		' The file is reloaded and the fields are listed afresh on every click.
 		PDFDoc.LoadFromFile(SourcePDF)
+		ListView1.Items.Clear()
 		If Not UsingAttributes Then
 			For Index = 0 To PDFDoc.GetFormFieldCount - 1
 				Item = ListView1.Items.Add(Index.ToString)

@@ -81,29 +81,36 @@ Public Class frmMain
         Dim bits As Long
         Dim length As Long
         Dim data() As Byte
+        Dim pin As GCHandle
         ' Each image is encoded into a new stream. The type passed to AddThumbnailByStream must
         ' match the format given to Save: BMP for page 1, JPEG for pages 2 and 3.
         Dim memoryStream As MemoryStream = New MemoryStream()
         pictureBox1.Image.Save(memoryStream, ImageFormat.Bmp)
-        data = memoryStream.GetBuffer()
+        data = memoryStream.ToArray()
         length = data.Length
+        pin = GCHandle.Alloc(data, GCHandleType.Pinned)
         ' Long is 64-bit in VB.NET, so the address fits whether the process is 32-bit or 64-bit.
         bits = CType(Marshal.UnsafeAddrOfPinnedArrayElement(data, 0), IntPtr).ToInt64()
         PDFDoc.AddThumbnailByStream(1, bits, length, PDFtoolkitX.TxgtImageType.Bmp)
+        pin.Free()
 
         memoryStream = New MemoryStream()
         pictureBox2.Image.Save(memoryStream, ImageFormat.Jpeg)
-        data = memoryStream.GetBuffer()
+        data = memoryStream.ToArray()
         length = data.Length
+        pin = GCHandle.Alloc(data, GCHandleType.Pinned)
         bits = CType(Marshal.UnsafeAddrOfPinnedArrayElement(data, 0), IntPtr).ToInt64()
         PDFDoc.AddThumbnailByStream(2, bits, length, PDFtoolkitX.TxgtImageType.Jpg)
+        pin.Free()
 
         memoryStream = New MemoryStream()
         pictureBox3.Image.Save(memoryStream, ImageFormat.Jpeg)
-        data = memoryStream.GetBuffer()
+        data = memoryStream.ToArray()
         length = data.Length
+        pin = GCHandle.Alloc(data, GCHandleType.Pinned)
         bits = CType(Marshal.UnsafeAddrOfPinnedArrayElement(data, 0), IntPtr).ToInt64()
         PDFDoc.AddThumbnailByStream(3, bits, length, PDFtoolkitX.TxgtImageType.Jpg)
+        pin.Free()
 
         ' Makes a viewer open the saved file with the thumbnail pane showing.
         PDFDoc.SetPageMode(PDFtoolkitX.TxgtPageMode.ShowThumbnails)
@@ -517,6 +524,7 @@ Public Class frmMain
         javaScriptAction1 = PDFDoc.CreatePDFJavaScriptAction()
         javaScriptAction1.JavaScript = "app.alert('Hello Team Fabrikam. FormField Actions ')"
         TextField.TriggerType = PDFtoolkitX.TxgtFormFieldActionTriggers.OnFieldFormat
+        TextField.SetJavaScriptAction(javaScriptAction1)
         PDFDoc.AddTextField(TextField, 1)
         PDFDoc.SaveToFile(OutputFile)
     End Sub
@@ -668,12 +676,14 @@ Public Class frmMain
         ' Open a form filling functions form
         Dim f As frmFormFill = New frmFormFill(PDFDoc, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub btnGet_n_SetAttrib_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGet_n_SetAttrib.Click
         ' Open a form filling properties form
         Dim f As frmFormFill = New frmFormFill(PDFDoc, True)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     'Annotation demonstration

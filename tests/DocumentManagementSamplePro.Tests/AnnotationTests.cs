@@ -56,12 +56,13 @@ namespace DocumentManagementSamplePro.Tests
         }
 
         [Fact]
-        public void TextIsOpenHiddenWithCornerRadii()
+        public void TextIsOpenShownWithCornerRadii()
         {
             var a = Job("btnTxtAnn", "/Text", "Text", "[0.18 0.55 0.34]", "/S", "[400 442 600 542]");
             Assert.Equal("true", a["Open"]);
             Assert.Equal("[25 20 1]", a["Border"]);
-            Assert.Equal("2", a["F"]);
+            // Invisible (1), not Hidden (2): a Text annotation shows.
+            Assert.Equal("1", a["F"]);
         }
 
         [Fact]
