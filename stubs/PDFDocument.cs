@@ -84,9 +84,10 @@ namespace PDFtoolkitX.Stubs {
             var saved = new MemoryStream();
             Doc.Save(saved, false);
             SavedDocumentManagement(saved);
-            File.WriteAllBytes(fileName, saved.ToArray());
+            byte[] bytes = saved.ToArray();
+            File.WriteAllBytes(fileName, bytes);
             try {
-                Open(saved.ToArray());
+                Open(bytes);
             }
             catch (PdfReaderException) {
             }
