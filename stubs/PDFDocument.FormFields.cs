@@ -86,9 +86,7 @@ namespace PDFtoolkitX.Stubs {
                 var url = new PdfDictionary(Doc);
                 url.Elements["/FS"] = new PdfName("/URL");
                 url.Elements["/F"] = new PdfString(button.SubmitURL);
-                var action = new PdfDictionary(Doc);
-                action.Elements["/Type"] = new PdfName("/Action");
-                action.Elements["/S"] = new PdfName("/SubmitForm");
+                PdfDictionary action = Action.Dictionary(this, "/SubmitForm");
                 action.Elements["/F"] = url;
                 // ExportFormat, bit 3 of the submit-form flags: the fields go as an HTML form.
                 action.Elements["/Flags"] = new PdfInteger(4);

@@ -267,7 +267,7 @@ namespace PDFtoolkitX.Stubs {
         internal abstract class Action {
             internal abstract PdfDictionary ToPdf(PDFDocument owner);
 
-            protected static PdfDictionary Dictionary(PDFDocument owner, string type) {
+            internal static PdfDictionary Dictionary(PDFDocument owner, string type) {
                 var action = new PdfDictionary(owner.Doc);
                 action.Elements["/Type"] = new PdfName("/Action");
                 action.Elements["/S"] = new PdfName(type);
