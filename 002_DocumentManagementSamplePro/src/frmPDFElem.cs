@@ -177,6 +177,7 @@ namespace Document_Management_Sample_Pro
 			if (ElemType == TxPDFElementType.etImageElement)
 			{			
 				ListView1.Columns.Add("ImageType",100,HorizontalAlignment.Left);
+				ListView1.Columns.Add("YCordDestination",100,HorizontalAlignment.Left);
 				ShowImage ();
 			}				
 			if (ElemType == TxPDFElementType.etCurveElement)

@@ -55,6 +55,7 @@ Public Class frmPDFElem
 
         If ElemType = 1 Then
             ListView1.Columns.Add("ImageType", 100, HorizontalAlignment.Left)
+            ListView1.Columns.Add("YCordDestination", 100, HorizontalAlignment.Left)
             Call ShowImage()
         End If
 

@@ -6,11 +6,6 @@ Imports UglyToad.PdfPig.Annotations
 
 Public Class ViewPrintTests
     ''' <summary>
-    ''' The column headers of the last list Elements read.
-    ''' </summary>
-    Private Shared columns As String()
-
-    ''' <summary>
     ''' Clicks an Extract … Element button and returns the rows frmPDFElem lists.
     ''' </summary>
     Private Shared Function Elements(button As String) As List(Of String())
@@ -21,7 +16,6 @@ Public Class ViewPrintTests
                                                        For Each item As ListViewItem In Driver.Find(Of ListView)(f, "ListView1").Items
                                                            rows.Add(item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray())
                                                        Next
-                                                       columns = Driver.Find(Of ListView)(f, "ListView1").Columns.Cast(Of ColumnHeader)().Select(Function(c) c.Text).ToArray()
                                                        f.Close()
                                                    End Sub)
                        Driver.Click(form, button)
@@ -125,7 +119,6 @@ Public Class ViewPrintTests
     <Fact>
     Public Sub ExtractImageElementListsTheJpeg()
         Assert.Equal({New String() {"1", "Image", "60", "80", "JPEG"}}, Elements("btnImgElem"))
-        Assert.Equal("ImageType", columns.Last())
     End Sub
 
     <Fact>

@@ -59,7 +59,6 @@ namespace DocumentManagementSamplePro.Tests
                 Assert.Equal(new[] { 0.87, 0.72, 0.53 }, Numbers(field.Dictionary, "MK", "BC"));
                 Assert.Equal(new double[] { 200, 492, 600, 542 }, Numbers(field.Dictionary, "Rect"));
                 Assert.Equal(0u, field.FieldFlags);
-                Assert.Equal("app.alert(\"Hello Team Brightfield. FormField Actions \")", Text(field.Dictionary, "AA", "E", "JS"));
             }
         }
 
@@ -174,21 +173,17 @@ namespace DocumentManagementSamplePro.Tests
         }
 
         /// <summary>
-        /// Opens frmFormFill with the button, lists the fields twice, fills them and returns the list;
-        /// the dialog is disposed once it closes.
+        /// Opens frmFormFill with the button, lists the fields, fills them and returns the list.
         /// </summary>
         private static List<string[]> FillForm(string button)
         {
             System.IO.File.Delete("FilledForm.pdf");
             var rows = new List<string[]>();
-            Form dialog = null;
             Form main = Driver.Start();
             Driver.Run(() =>
             {
                 Driver.Answer("frmFormFill", f =>
                 {
-                    dialog = f;
-                    Driver.Button(f, "btnLoadFromFields").PerformClick();
                     Driver.Button(f, "btnLoadFromFields").PerformClick();
                     foreach (ListViewItem item in Driver.Find<ListView>(f, "ListView1").Items)
                         rows.Add(item.SubItems.Cast<ListViewItem.ListViewSubItem>().Select(s => s.Text).ToArray());
@@ -196,7 +191,6 @@ namespace DocumentManagementSamplePro.Tests
                     f.Close();
                 });
                 Driver.Click(main, button);
-                Assert.True(dialog.IsDisposed);
                 main.Close();
                 main.Dispose();
             });

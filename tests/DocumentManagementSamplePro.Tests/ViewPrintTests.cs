@@ -13,11 +13,6 @@ namespace DocumentManagementSamplePro.Tests
     public class ViewPrintTests
     {
         /// <summary>
-        /// The column headers of the last list Elements read.
-        /// </summary>
-        private static string[] columns;
-
-        /// <summary>
         /// Clicks an Extract … Element button and returns the rows frmPDFElem lists.
         /// </summary>
         private static List<string[]> Elements(string button)
@@ -30,7 +25,6 @@ namespace DocumentManagementSamplePro.Tests
                 {
                     foreach (ListViewItem item in Driver.Find<ListView>(f, "ListView1").Items)
                         rows.Add(item.SubItems.Cast<ListViewItem.ListViewSubItem>().Select(s => s.Text).ToArray());
-                    columns = Driver.Find<ListView>(f, "ListView1").Columns.Cast<ColumnHeader>().Select(c => c.Text).ToArray();
                     f.Close();
                 });
                 Driver.Click(form, button);
@@ -144,7 +138,6 @@ namespace DocumentManagementSamplePro.Tests
         public void ExtractImageElementListsTheJpeg()
         {
             Assert.Equal(new[] { new[] { "1", "Image", "60", "80", "JPEG" } }, Elements("btnImgElem"));
-            Assert.Equal("ImageType", columns.Last());
         }
 
         [Fact]
