@@ -131,14 +131,7 @@ Public Class AnnotationTests
 
     <Fact>
     Public Sub AnnotationAfterInkIsReadInPointsAgain()
-        System.IO.File.Delete("Output.pdf")
-        Dim form As Form = Driver.Start()
-        Driver.Run(Sub()
-                       Driver.Click(form, "btnInkAnn")
-                       Driver.Click(form, "btnStmAnn")
-                       form.Close()
-                       form.Dispose()
-                   End Sub)
+        Driver.Job("btnInkAnn", "btnStmAnn")
         Assert.Equal("[300 192 450 342]", Annotation()("Rect"))
     End Sub
 End Class

@@ -187,14 +187,7 @@ Public Class DocumentManagementTests
     ''' </summary>
     <Fact>
     Public Sub WatermarkLeavesTheNextJobMeasuringInPoints()
-        System.IO.File.Delete("Output.pdf")
-        Dim form As Form = Driver.Start()
-        Driver.Run(Sub()
-                       Driver.Click(form, "btnWatermark")
-                       Driver.Click(form, "btnTXTFLD")
-                       form.Close()
-                       form.Dispose()
-                   End Sub)
+        Driver.Job("btnWatermark", "btnTXTFLD")
         Using doc = PdfDocument.Open("Output.pdf")
             Dim box = doc.GetPage(1).ExperimentalAccess.GetAnnotations().Single().Rectangle
             Assert.Equal({200.0, 92.0, 600.0, 142.0}, {box.Left, box.Bottom, box.Right, box.Top})

@@ -121,13 +121,15 @@ Public Module Driver
     End Function
 
     ''' <summary>
-    ''' Starts the program, clicks one of its buttons with Output.pdf removed, and closes it.
+    ''' Starts the program, clicks its buttons in turn with Output.pdf removed, and closes it.
     ''' </summary>
-    Public Sub Job(button As String)
+    Public Sub Job(ParamArray buttons As String())
         System.IO.File.Delete("Output.pdf")
         Dim form As Form = Start()
         Run(Sub()
-                Click(form, button)
+                For Each button As String In buttons
+                    Click(form, button)
+                Next
                 form.Close()
                 form.Dispose()
             End Sub)
