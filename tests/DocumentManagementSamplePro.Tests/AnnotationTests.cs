@@ -157,15 +157,7 @@ namespace DocumentManagementSamplePro.Tests
         [Fact]
         public void AnnotationAfterInkIsReadInPointsAgain()
         {
-            System.IO.File.Delete("Output.pdf");
-            Form form = Driver.Start();
-            Driver.Run(() =>
-            {
-                Driver.Click(form, "btnInkAnn");
-                Driver.Click(form, "btnStmAnn");
-                form.Close();
-                form.Dispose();
-            });
+            Driver.Job("btnInkAnn", "btnStmAnn");
             Assert.Equal("[300 392 450 542]", Annotation()["Rect"]);
         }
     }

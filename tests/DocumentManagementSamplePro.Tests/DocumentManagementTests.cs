@@ -272,14 +272,7 @@ namespace DocumentManagementSamplePro.Tests
         [Fact]
         public void EncryptionStaysWithItsOwnDocumentOnTheSharedControl()
         {
-            System.IO.File.Delete("Output.pdf");
-            var form = Driver.Start();
-            Driver.Run(() =>
-            {
-                Driver.Click(form, "btnEncr");
-                Driver.Click(form, "btnComp");
-                form.Close();
-            });
+            Driver.Job("btnEncr", "btnComp");
             using (var doc = PdfDocument.Open("Output.pdf"))
             {
                 Assert.False(doc.IsEncrypted);

@@ -136,15 +136,16 @@ namespace DocumentManagementSamplePro.Tests
         }
 
         /// <summary>
-        /// Starts the program, clicks one of its buttons with Output.pdf removed, and closes it.
+        /// Starts the program, clicks its buttons in turn with Output.pdf removed, and closes it.
         /// </summary>
-        public static void Job(string button)
+        public static void Job(params string[] buttons)
         {
             System.IO.File.Delete("Output.pdf");
             Form form = Start();
             Run(() =>
             {
-                Click(form, button);
+                foreach (string button in buttons)
+                    Click(form, button);
                 form.Close();
                 form.Dispose();
             });
