@@ -17,7 +17,7 @@ public class frmMain : System.Windows.Forms.Form
 {
 
 		/// <summary>
-		/// Sample file paths are filled in by Form1_Load and used read-only by the handlers.
+		/// Sample file paths are filled in by frmMain_Load and used read-only by the handlers.
 		/// </summary>
 		private string InputFile1;
 		private string InputFile2;
@@ -943,7 +943,7 @@ private void InitializeComponent()
 			this.Name = "frmMain";
 			this.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen;
 			this.Text = "Document Management Sample";
-			this.Load += new System.EventHandler(this.Form1_Load);
+			this.Load += new System.EventHandler(this.frmMain_Load);
 			this.tsAllFeatures.ResumeLayout(false);
 			this.tsDocumentManagement.ResumeLayout(false);
 			this.gbDocMgt.ResumeLayout(false);
@@ -971,7 +971,7 @@ static void Main()
 	Application.Run(new frmMain());
 }
 
-private void Form1_Load(object sender, System.EventArgs e)
+private void frmMain_Load(object sender, System.EventArgs e)
 {
 	// Application.ExecutablePath ends in the executable's file name, so the first of the seven
 	// ".." segments cancels that name and the other six climb six folders. For example,
