@@ -1386,7 +1386,7 @@ private void btnUsrVar_Click(object sender, System.EventArgs e)
 	// therefore read their coordinates in points.
 	PDFDoc.MeasurementUnit = TxgtMeasurementUnit.muPoint;
 
-	gtTextWatermarkTemplateX objWaterMark = (gtTextWatermarkTemplateX)(gtTextWatermarkTemplateX)PDFDoc.GetTextWatermark();
+	gtTextWatermarkTemplateX objWaterMark = PDFDoc.GetTextWatermark();
 	// The <%...%> placeholders are filled in for each page, so every page gets its own page
 	// number, page total and date.
 	objWaterMark.Text = "Page <%PageNo%> of <%totPage%> , Date - <%Longdate%>";
@@ -1416,17 +1416,16 @@ private void btnThumb_Click(object sender, System.EventArgs e)
 	PDFDoc.LoadFromFile(InputFile1);
 
 	byte[] buffer;
-	long n, n1;
+	long address;
 	using(System.IO.MemoryStream ms = new System.IO.MemoryStream())
 	{
 		pictureBox1.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Bmp);
 		buffer = ms.ToArray();
-		n = buffer.Length;
 		System.Runtime.InteropServices.GCHandle pin = System.Runtime.InteropServices.GCHandle.Alloc(buffer, System.Runtime.InteropServices.GCHandleType.Pinned);
-		n1 = System.Runtime.InteropServices.Marshal.UnsafeAddrOfPinnedArrayElement(buffer, 0).ToInt64();
+		address = System.Runtime.InteropServices.Marshal.UnsafeAddrOfPinnedArrayElement(buffer, 0).ToInt64();
 		// Each image goes to its own page: the BMP to page 1 and the two JPEGs below to pages 2
 		// and 3.
-		PDFDoc.AddThumbnailByStream(1, n1, (int)n, TxgtImageType.itBMP);
+		PDFDoc.AddThumbnailByStream(1, address, buffer.Length, TxgtImageType.itBMP);
 		pin.Free();
 	}
 
@@ -1434,10 +1433,9 @@ private void btnThumb_Click(object sender, System.EventArgs e)
 	{
 		pictureBox2.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg);
 		buffer = ms.ToArray();
-		n = buffer.Length;
 		System.Runtime.InteropServices.GCHandle pin = System.Runtime.InteropServices.GCHandle.Alloc(buffer, System.Runtime.InteropServices.GCHandleType.Pinned);
-		n1 = System.Runtime.InteropServices.Marshal.UnsafeAddrOfPinnedArrayElement(buffer, 0).ToInt64();
-		PDFDoc.AddThumbnailByStream(2, n1, (int)n, TxgtImageType.itJPEG);
+		address = System.Runtime.InteropServices.Marshal.UnsafeAddrOfPinnedArrayElement(buffer, 0).ToInt64();
+		PDFDoc.AddThumbnailByStream(2, address, buffer.Length, TxgtImageType.itJPEG);
 		pin.Free();
 	}
 
@@ -1445,10 +1443,9 @@ private void btnThumb_Click(object sender, System.EventArgs e)
 	{
 		pictureBox3.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg);
 		buffer = ms.ToArray();
-		n = buffer.Length;
 		System.Runtime.InteropServices.GCHandle pin = System.Runtime.InteropServices.GCHandle.Alloc(buffer, System.Runtime.InteropServices.GCHandleType.Pinned);
-		n1 = System.Runtime.InteropServices.Marshal.UnsafeAddrOfPinnedArrayElement(buffer, 0).ToInt64();
-		PDFDoc.AddThumbnailByStream(3, n1, (int)n, TxgtImageType.itJPEG);
+		address = System.Runtime.InteropServices.Marshal.UnsafeAddrOfPinnedArrayElement(buffer, 0).ToInt64();
+		PDFDoc.AddThumbnailByStream(3, address, buffer.Length, TxgtImageType.itJPEG);
 		pin.Free();
 	}
 
@@ -1492,7 +1489,7 @@ private void btnFileAttach_Click(object sender, System.EventArgs e)
 {
 	PDFDoc.LoadFromFile(InputFile2);
 
-	PDFtoolkitX.gtPDFFileAttachmentX objAttach = (gtPDFFileAttachmentX)PDFDoc.CreatePDFFileAttachment();
+	PDFtoolkitX.gtPDFFileAttachmentX objAttach = PDFDoc.CreatePDFFileAttachment();
 	
 	objAttach.FileName = InputFile1;
 	objAttach.Author = "Brightfield Software";
