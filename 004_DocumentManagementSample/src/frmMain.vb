@@ -78,8 +78,7 @@ Public Class frmMain
 
     Private Sub btnThumb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnThumb.Click
         PDFDoc.LoadFromFile(InputFile1)
-        Dim bits As Long
-        Dim length As Long
+        Dim address As Long
         Dim data() As Byte
         Dim pin As GCHandle
         ' Each image is encoded into a new stream. The type passed to AddThumbnailByStream must
@@ -87,29 +86,26 @@ Public Class frmMain
         Dim memoryStream As MemoryStream = New MemoryStream()
         pictureBox1.Image.Save(memoryStream, ImageFormat.Bmp)
         data = memoryStream.ToArray()
-        length = data.Length
         pin = GCHandle.Alloc(data, GCHandleType.Pinned)
         ' Long is 64-bit in VB.NET, so the address fits whether the process is 32-bit or 64-bit.
-        bits = CType(Marshal.UnsafeAddrOfPinnedArrayElement(data, 0), IntPtr).ToInt64()
-        PDFDoc.AddThumbnailByStream(1, bits, length, PDFtoolkitX.TxgtImageType.Bmp)
+        address = Marshal.UnsafeAddrOfPinnedArrayElement(data, 0).ToInt64()
+        PDFDoc.AddThumbnailByStream(1, address, data.Length, PDFtoolkitX.TxgtImageType.Bmp)
         pin.Free()
 
         memoryStream = New MemoryStream()
         pictureBox2.Image.Save(memoryStream, ImageFormat.Jpeg)
         data = memoryStream.ToArray()
-        length = data.Length
         pin = GCHandle.Alloc(data, GCHandleType.Pinned)
-        bits = CType(Marshal.UnsafeAddrOfPinnedArrayElement(data, 0), IntPtr).ToInt64()
-        PDFDoc.AddThumbnailByStream(2, bits, length, PDFtoolkitX.TxgtImageType.Jpg)
+        address = Marshal.UnsafeAddrOfPinnedArrayElement(data, 0).ToInt64()
+        PDFDoc.AddThumbnailByStream(2, address, data.Length, PDFtoolkitX.TxgtImageType.Jpg)
         pin.Free()
 
         memoryStream = New MemoryStream()
         pictureBox3.Image.Save(memoryStream, ImageFormat.Jpeg)
         data = memoryStream.ToArray()
-        length = data.Length
         pin = GCHandle.Alloc(data, GCHandleType.Pinned)
-        bits = CType(Marshal.UnsafeAddrOfPinnedArrayElement(data, 0), IntPtr).ToInt64()
-        PDFDoc.AddThumbnailByStream(3, bits, length, PDFtoolkitX.TxgtImageType.Jpg)
+        address = Marshal.UnsafeAddrOfPinnedArrayElement(data, 0).ToInt64()
+        PDFDoc.AddThumbnailByStream(3, address, data.Length, PDFtoolkitX.TxgtImageType.Jpg)
         pin.Free()
 
         ' Makes a viewer open the saved file with the thumbnail pane showing.
@@ -259,7 +255,7 @@ Public Class frmMain
         objTextWatermark.Text = "Confidential"
         objTextWatermark.Angle = 45
         objTextWatermark.Font.Name = "Arial"
-        objTextWatermark.Font.Size = CDec(60)
+        objTextWatermark.Font.Size = 60
         objTextWatermark.Font.Bold = True
         ' ToOle already returns an Integer, so this round trip through a string gives back the
         ' same number. OLE colours keep red in the low byte, so Color.Red becomes 255 (0x0000FF).
@@ -293,7 +289,7 @@ Public Class frmMain
         ' each page. Only TestVar is computed in this form.
         objTextWatermark.Text = "Page <%PageNo%> of <%totPage%> , Date - <%Longdate%>"
         objTextWatermark.Font.Name = "Times New Roman"
-        objTextWatermark.Font.Size = CDec(16)
+        objTextWatermark.Font.Size = 16
         ' Color.Maroon is (128, 0, 0), so the OLE value is 128.
         objTextWatermark.TextColor = Integer.Parse(System.Drawing.ColorTranslator.ToOle(Color.Maroon).ToString())
         objTextWatermark.RenderMode = TxgtRenderMode.Fill
