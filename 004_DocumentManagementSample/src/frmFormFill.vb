@@ -30,7 +30,7 @@ Public Class frmFormFill
 	Private Sub btnLoadFromFields_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadFromFields.Click
 		Dim Index As Integer
 		Dim R As Integer
-		Dim a As Array
+		Dim Values As Array
 		Dim Item As ListViewItem
 		Dim AllowedValues As String
 		Dim FormField As gtFormFieldX
@@ -45,15 +45,15 @@ Public Class frmFormFill
 				' The type value is used as an index into FieldTypes, so it must be one of 0-5
 				' as filled in the Load handler.
 				Item.SubItems.Add(FieldTypes(CInt(PDFDoc.GetFormFieldTypeByIndex(Index))))
-				a = PDFDoc.GetFormFieldAllowedValuesByIndex(Index)
+				Values = PDFDoc.GetFormFieldAllowedValuesByIndex(Index)
 				' Joins the allowed values with ", ", e.g. {"Male", "Female"} gives "Male,
 				' Female". An empty array leaves the cell blank.
 				AllowedValues = ""
-				For R = 0 To a.Length - 1
+				For R = 0 To Values.Length - 1
 					If R = 0 Then
-						AllowedValues = a.GetValue(R).ToString
+						AllowedValues = Values.GetValue(R).ToString
 					Else
-						AllowedValues = AllowedValues + ", " + a.GetValue(R)
+						AllowedValues = AllowedValues + ", " + Values.GetValue(R)
 					End If
 				Next
 
@@ -67,13 +67,13 @@ Public Class frmFormFill
 				Item = ListView1.Items.Add(Index.ToString)
 				Item.SubItems.Add(FormField.FieldName)
 				Item.SubItems.Add(FieldTypes(CInt(FormField.FieldType)))
-				a = FormField.AllowedValues
+				Values = FormField.AllowedValues
 				AllowedValues = ""
-				For R = 0 To a.Length - 1
+				For R = 0 To Values.Length - 1
 					If R = 0 Then
-						AllowedValues = a.GetValue(R).ToString()
+						AllowedValues = Values.GetValue(R).ToString()
 					Else
-						AllowedValues = AllowedValues + ", " + a.GetValue(R)
+						AllowedValues = AllowedValues + ", " + Values.GetValue(R)
 					End If
 				Next
 				Item.SubItems.Add(AllowedValues)

@@ -35,37 +35,37 @@ Public Class frmPDFElem
         ' Extra columns follow the four designer columns (#, Type, XCordOrigin, YCordOrigin). They
         ' must stay in the same order as the sub-items the matching Show method appends after the
         ' Y origin.
-        If ElemType = 0 Then
+        If ElemType = TxPDFElementType.pedText Then
             ListView1.Columns.Add("Text", 370, HorizontalAlignment.Left)
             Call ShowText()
         End If
-        If ElemType = 4 Then
+        If ElemType = TxPDFElementType.pedLine Then
             ListView1.Columns.Add("XCordDestination", 100, HorizontalAlignment.Left)
             ListView1.Columns.Add("YCordDestination", 100, HorizontalAlignment.Left)
             Call ShowPath()
         End If
 
 
-        If ElemType = 5 Then
+        If ElemType = TxPDFElementType.pedRectangle Then
             ListView1.Columns.Add("XCordDestination", 100, HorizontalAlignment.Left)
             ListView1.Columns.Add("YCordDestination", 100, HorizontalAlignment.Left)
             ListView1.Columns.Add("Is Closed", 100, HorizontalAlignment.Left)
             Call ShowPath()
         End If
 
-        If ElemType = 1 Then
+        If ElemType = TxPDFElementType.pedImage Then
             ListView1.Columns.Add("ImageType", 100, HorizontalAlignment.Left)
             ListView1.Columns.Add("YCordDestination", 100, HorizontalAlignment.Left)
             Call ShowImage()
         End If
 
-        If ElemType = 6 Then
+        If ElemType = TxPDFElementType.pedCurve Then
             ListView1.Columns.Add("Points", 100, HorizontalAlignment.Left)
             ListView1.Columns.Add("Is Closed", 100, HorizontalAlignment.Left)
             Call ShowPath()
         End If
 
-        If ElemType = 3 Then
+        If ElemType = TxPDFElementType.pedForm Then
             ListView1.Columns.Add("Field Name", 100, HorizontalAlignment.Left)
             ListView1.Columns.Add("Field Value", 100, HorizontalAlignment.Left)
             ListView1.Columns.Add("Field Type", 100, HorizontalAlignment.Left)
@@ -188,7 +188,7 @@ Public Class frmPDFElem
         Dim lPDFRectangleElement As PDFtoolkitX.gtPDFRectangleElementX
         Dim lPDFCurveElement As PDFtoolkitX.gtPDFCurveElementX
         Dim i1 As Integer
-        Dim ia As Integer()
+        Dim lPointArray As Integer()
         Dim lPts As String
 
         lTotalElems = PDFDoc.GetTotalPDFElementsInPage(1) - 1
@@ -222,10 +222,10 @@ Public Class frmPDFElem
                             lPDFCurveElement = lPDFPathElement.GetCurveElementAt(j)
                             ' Points are joined with a trailing separator, e.g. {10, 20, 30}
                             ' becomes "10, 20, 30, ".
-                            ia = lPDFCurveElement.Points
+                            lPointArray = lPDFCurveElement.Points
                             lPts = ""
-                            For i1 = 0 To ia.Length - 1
-                                lPts = lPts & ia(i1).ToString & ", "
+                            For i1 = 0 To lPointArray.Length - 1
+                                lPts = lPts & lPointArray(i1).ToString & ", "
                             Next
                             If ElemType = TxPDFElementType.pedCurve Then
                                 lListItem = ListView1.Items.Add(i.ToString)
