@@ -128,7 +128,7 @@ Partial Public Class frmViewer
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         PDFSearchPanel.Visible = Not PDFSearchPanel.Visible
         If PDFSearchPanel.Visible = True Then
             ' 136 + 496 = 632, so the viewer ends exactly where the search panel starts. At 760 it
